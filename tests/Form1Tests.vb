@@ -6,27 +6,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub LeftButtonDragMovesTheWindowByTheMouseOffsetUntilReleased()
-        Using form As New Form1()
-            form.Show()
-            form.Location = New Point(100, 100)
-            Mouse(form, "MouseDown", MouseButtons.Left, 10, 10)
-            Mouse(form, "MouseMove", MouseButtons.Left, 15, 17)
-            Assert.Equal(New Point(105, 107), form.Location)
-            Mouse(form, "MouseUp", MouseButtons.Left, 15, 17)
-            Mouse(form, "MouseMove", MouseButtons.None, 40, 40)
-            Assert.Equal(New Point(105, 107), form.Location)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub RightButtonDoesNotDrag()
+    Public Sub OnlyTheLeftButtonDragsTheWindowByTheMouseOffsetUntilReleased()
         Using form As New Form1()
             form.Show()
             form.Location = New Point(100, 100)
             Mouse(form, "MouseDown", MouseButtons.Right, 10, 10)
             Mouse(form, "MouseMove", MouseButtons.Right, 15, 17)
             Assert.Equal(New Point(100, 100), form.Location)
+            Mouse(form, "MouseDown", MouseButtons.Left, 10, 10)
+            Mouse(form, "MouseMove", MouseButtons.Left, 15, 17)
+            Assert.Equal(New Point(105, 107), form.Location)
+            Mouse(form, "MouseUp", MouseButtons.Left, 15, 17)
+            Mouse(form, "MouseMove", MouseButtons.None, 40, 40)
+            Assert.Equal(New Point(105, 107), form.Location)
         End Using
     End Sub
 

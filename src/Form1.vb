@@ -1,5 +1,5 @@
 Public Class Form1
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles DownloadBtn.Click
+    Private Sub DownloadBtn_Click(sender As Object, e As EventArgs) Handles DownloadBtn.Click
         If VideoUrl.Text = "" Then
             MessageBox.Show("YOU NEED TO ADD THE VIDEO URL!")
         ElseIf OutputPath.Text = "" Then
@@ -66,7 +66,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles VideoUrl.TextChanged
+    Private Sub VideoUrl_TextChanged(sender As Object, e As EventArgs) Handles VideoUrl.TextChanged
 
     End Sub
 End Class

@@ -21,15 +21,11 @@ Public Class Form1
         Process.Start("https://www.videotools.example")
     End Sub
 
-    Private Sub exitBtn_Click(sender As Object, e As EventArgs)
-        Application.Exit()
-    End Sub
-
     Private Sub HelpBtn_Click(sender As Object, e As EventArgs) Handles HelpBtn.Click
         Process.Start("https://www.videotools.example/p/idownloader.html")
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles ExitBtn.Click
+    Private Sub ExitBtn_Click(sender As Object, e As EventArgs) Handles ExitBtn.Click
         Application.Exit()
     End Sub
 

@@ -52,13 +52,9 @@ Public Class Form1
 
     Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles MyBase.MouseMove
         If IsFormBeingDragged Then
-            Dim temp As Point = New Point
             ' e.X is relative to the form, so adding its change keeps the grab point under the
             ' cursor: form at 100, pressed at 10, cursor at 15 gives 105.
-            temp.X = Me.Location.X + (e.X - MouseDownX)
-            temp.Y = Me.Location.Y + (e.Y - MouseDownY)
-            Me.Location = temp
-            temp = Nothing
+            Me.Location = New Point(Me.Location.X + (e.X - MouseDownX), Me.Location.Y + (e.Y - MouseDownY))
         End If
     End Sub
 
